@@ -86,7 +86,7 @@ Public Class Archives
             Dim fi As FileInfo
 
             Dim dossier As String = tx.lire1("C:\LAM500\Sauv")
-            fi = New FileInfo(dossier & "\Encours.sauv")
+            fi = New FileInfo(Path.Combine(dossier, "Encours.sauv"))
             nomdossier = fi.DirectoryName
 
             For Each nomfichier In Directory.GetFiles(nomdossier)
@@ -165,7 +165,7 @@ Public Class Archives
         Try
             Dim nomfichier, nomdossier As String
             Dim fi As FileInfo
-            Dim dossier As String = tx.lire1("C:\LAM500\Sauv") & "\Encours.sauv"
+            Dim dossier As String = Path.Combine(tx.lire1("C:\LAM500\Sauv"), "Encours.sauv")
             fi = New FileInfo(dossier)
             nomdossier = fi.DirectoryName
             For Each nomfichier In Directory.GetFiles(nomdossier)
@@ -289,7 +289,7 @@ Public Class Archives
                             Me.ListBox1.Items.Add(S3)
                         End If
                     Else : If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And m2(0) >= DateTimePicker1.Text And m2(3) = ComboBox1.Text) Then
-                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(13) <> "?") Then
+                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
                             End If
@@ -363,7 +363,7 @@ Public Class Archives
                         S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(26), 14) & "|    " & compteur.ToString
                         Me.ListBox1.Items.Add(S3)
                     Else
-                        If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(13) <> "?") Then
+                        If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
                             middle = "*"
                         Else : middle = " "
                         End If
@@ -530,8 +530,8 @@ Public Class Archives
             Dim src As String
             Dim dest As String
             Dim dossier As String = tx.lire1("C:\LAM500\Sauv")
-            src = dossier & "\Encours.sauv"
-            dest = dossier & "\" & Me.TextBox2.Text & ".sauv"
+            src = Path.Combine(dossier, "Encours.sauv")
+            dest = Path.Combine(dossier, Me.TextBox2.Text & ".sauv")
 
             ' Comparing a string with Nothing treats Nothing as "", so this catches an empty box.
             ' dest is built before this test but is not used when the test exits.
@@ -567,7 +567,7 @@ Public Class Archives
         Try
             Dim src As String
             Dim dossier As String = tx.lire1("C:\LAM500\Sauv")
-            src = dossier & "\" & Me.ComboBox3.Text & ".sauv"
+            src = Path.Combine(dossier, Me.ComboBox3.Text & ".sauv")
 
             If (Me.ComboBox3.Text = Nothing) Then
                 MessageBox.Show("Choisissez une base à supprimer", "Attention")
@@ -677,7 +677,7 @@ Public Class Archives
             Dim num As Integer
             Dim Str(0) As Char : Str(0) = "|"
             Dim strings() As String = ligne.Split(Str)
-            num = CInt(strings(10))
+            num = CInt(strings(11))
             'ecriture dans un nouveau fichier texte du numero du tube et le nom avec le chemin du fichier à ouvrir
             Dim base As String = Me.base(Me.ComboBox2.Text)
             tx.ecrirenouveau("num.txt", num & "|" & base)

@@ -169,6 +169,7 @@ Partial Public Class Form1
                 ' The file text is converted to an Integer interval in milliseconds. Non-numeric
                 ' content throws, and the catch skips the rest of the reset.
                 timer1.Interval = tx.lire1("C:\LAM500\time")
+                compte = timer1.Interval
             Else
                 timer1.Enabled = False
             End If
@@ -333,7 +334,7 @@ Partial Public Class Form1
         Try
             timer1.Stop()
             ' Restarting resets the countdown, so the idle period runs from the end of the dialog.
-            ' The interval here comes from compte, not from the time file.
+            ' The interval here comes from compte, which initialisation reads from the time file.
             timer1.Interval = compte
             timer1.Start()
         Catch
@@ -392,16 +393,16 @@ sortie:
             ' since SauvAn is called only from Form1_Load. The copy is named after the year that
             ' is starting.
             If dateTemp.Day = CDbl("01") AndAlso dateTemp.Month = CDbl("01") Then
-                If IO.File.Exists(path & "\" & "Encours.sauv") Then
+                If IO.File.Exists(IO.Path.Combine(path, "Encours.sauv")) Then
                     ' An existing year file blocks a second rollover when the program is opened
                     ' again the same day.
-                    If Not IO.File.Exists(path & "\" & CStr(dateTemp.Year) & ".sauv") Then
+                    If Not IO.File.Exists(IO.Path.Combine(path, CStr(dateTemp.Year) & ".sauv")) Then
 
                         ' Copy, delete, then recreate leaves an empty Encours.sauv for the new
                         ' year.
-                        System.IO.File.Copy(path & "\" & "Encours.sauv", path & "\" & CStr(dateTemp.Year) & ".sauv")
-                        Kill(path & "\" & "Encours.sauv")
-                        tx.creer(path & "\" & "Encours.sauv")
+                        System.IO.File.Copy(IO.Path.Combine(path, "Encours.sauv"), IO.Path.Combine(path, CStr(dateTemp.Year) & ".sauv"))
+                        Kill(IO.Path.Combine(path, "Encours.sauv"))
+                        tx.creer(IO.Path.Combine(path, "Encours.sauv"))
                     End If
                 End If
             End If

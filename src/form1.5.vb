@@ -110,7 +110,7 @@ Partial Public Class Form1
                 a = Label2.Text & "|" & Label4.Text & "|" & Label6.Text & "|" & Label8.Text & "|" & Label17.Text & "|" & Label28.Text & "|" & Label29.Text & "|" & Label32.Text & "|" & Label52.Text & "|" & Label53.Text & "|" & Label54.Text & "|" & Label9.Text & "|" & Label11.Text & "|" & Label12.Text & "|" & Label13.Text & "|" & Label14.Text & "|" & Label18.Text & "|" & Label30.Text & "|" & Label31.Text & "|" & Label33.Text & "|" & Label61.Text & "|" & Label62.Text & "|" & Label63.Text & "|" & Label15.Text & "|"
                 tx.supprimmeLigne("C:\LAM500\res.txt", a)
                 lectureresu()
-                T -= 1
+                T = Integer.Parse(Label9.Text)
                 ' Integer.Parse throws on a non-numeric label, and every assignment after it is
                 ' skipped.
                 W = Integer.Parse(Label2.Text)

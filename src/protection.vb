@@ -7,6 +7,20 @@ Public Class protection
         InitializeComponent()
 
         'Ajoutez une initialisation quelconque après l'appel InitializeComponent()
+        adresseProtect = "C:\LAM500\Protect"
+        nomfich1 = adresseProtect & "\client.dat"
+        nomfich2 = adresseProtect & "\clef.dat"
+        nomfich3 = adresseProtect & "\essai.dat"
+        nomfich5 = adresseProtect & "\cfg1.dat"
+        nomfich6 = adresseProtect & "\cfg2.dat"
+        nomfich7 = adresseProtect & "\cfg3.dat"
+        nomfich8 = adresseProtect & "\cfg4.dat"
+        nomfich9 = adresseProtect & "\cfg5.dat"
+        nomfich10 = adresseProtect & "\cfg6.dat"
+        nomfich11 = adresseProtect & "\cfg7.dat"
+        dtime1 = New Date(2008, 3, 12, 10, 24, 0)
+        dtime2 = New Date(2008, 5, 6, 14, 51, 0)
+        dtime3 = New Date(2009, 1, 19, 9, 8, 0)
 
     End Sub
 
