@@ -193,13 +193,13 @@ Public Class Archives
         End Try
     End Function
     Private Sub RechNum()
+        Dim aa As Integer = FreeFile()
         Try 'recherche de l'archivage par rapport au numéro de tube
             numéro = TextBox1.Text
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
 
             Dim m1, middle As String
             Dim m2 As String()
-            Dim aa As Integer = FreeFile()
             Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
@@ -210,18 +210,19 @@ Public Class Archives
                     m1 = LineInput(aa)
                     ' compteur counts every line read, matching or not, so the number at the end
                     ' of a row is the record's 1-based line in the archive file. init() sets it
-                    ' back to 0 after each pass; without that reset the next scan would continue
-                    ' from the previous total.
+                    ' back to 0 after each pass, the catch included; without that reset the next
+                    ' scan would continue from the previous total.
                     compteur += 1
                     m2 = m1.Split(cs)
                     ' Records with more than 23 fields carry the extra result fields 19, 21 and 23
                     ' and keep the operator in field 26; shorter ones keep it in field 22. The
                     ' short branch reads up to field 22, so a line with fewer than 23 fields, a
-                    ' blank line included, raises an error and the catch ends the scan.
+                    ' blank line included, raises an error and the catch ends the scan, closing
+                    ' the file.
                     If m2.Length > 23 Then
-                        ' The start date is compared as text, character by character, between
-                        ' field 0 and the picker's short-date text.
-                        If (m2(1) = numéro And m2(0) >= DateTimePicker1.Text) Then
+                        ' Field 0, written as short-date text, is compared as a date with the
+                        ' picker's day.
+                        If (m2(1) = numéro And CDate(m2(0)) >= DateTimePicker1.Value.Date) Then
                             ' A "*" beside the name marks a record whose field 20 is not "^^^^" or
                             ' where any listed result field is not "?".
                             If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?" Or m2(19) <> "?" Or m2(21) <> "?" Or m2(23) <> "?") Then
@@ -237,7 +238,7 @@ Public Class Archives
                             Me.ListBox1.Items.Add(S3)
                         End If
                     Else
-                        If (m2(1) = numéro And m2(0) >= DateTimePicker1.Text) Then
+                        If (m2(1) = numéro And CDate(m2(0)) >= DateTimePicker1.Value.Date) Then
                             If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
@@ -258,17 +259,19 @@ Public Class Archives
             End If
 
         Catch
+            FileClose(aa)
+            init()
             MessageBox.Show("Erreur de recherche par numéro", "Attention")
         End Try
     End Sub
     Private Sub RechNom()
+        Dim aa As Integer = FreeFile()
         Try 'recheche de l'archivage par rapport au nom
             Nom = TextBox1.Text
 
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
             Dim m1, middle As String
             Dim m2 As String()
-            Dim aa As Integer = FreeFile()
             Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
@@ -280,7 +283,7 @@ Public Class Archives
                     compteur += 1
                     m2 = m1.Split(cs)
                     If m2.Length > 23 Then
-                        If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And m2(0) >= DateTimePicker1.Text And m2(3) = ComboBox1.Text) Then
+                        If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(m2(0)) >= DateTimePicker1.Value.Date And m2(3) = ComboBox1.Text) Then
                             If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?" Or m2(19) <> "?" Or m2(21) <> "?" Or m2(23) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
@@ -288,7 +291,7 @@ Public Class Archives
                             S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(26), 14) & "|    " & compteur.ToString
                             Me.ListBox1.Items.Add(S3)
                         End If
-                    Else : If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And m2(0) >= DateTimePicker1.Text And m2(3) = ComboBox1.Text) Then
+                    Else : If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(m2(0)) >= DateTimePicker1.Value.Date And m2(3) = ComboBox1.Text) Then
                             If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
@@ -306,6 +309,8 @@ Public Class Archives
                 init2()
             End If
         Catch
+            FileClose(aa)
+            init()
             MessageBox.Show("Erreur de recherche par nom", "Attention")
         End Try
     End Sub
@@ -336,6 +341,7 @@ Public Class Archives
         Button1.Text = "Valider"
     End Sub
     Private Sub voir()
+        Dim aa As Integer = FreeFile()
         Try
             ListBox1.Items.Clear()
             numéro = TextBox1.Text
@@ -343,7 +349,6 @@ Public Class Archives
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
             Dim m1, middle As String
             Dim m2 As String()
-            Dim aa As Integer = FreeFile()
             Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
@@ -382,6 +387,8 @@ Public Class Archives
                 MessageBox.Show("Base de donnée vide", "Attention")
             End If
         Catch
+            FileClose(aa)
+            init()
             MessageBox.Show("Erreur de chargement", "Attention")
         End Try
     End Sub
@@ -443,6 +450,7 @@ Public Class Archives
     ''' runs the search chosen by the radio buttons, "Voir" lists the whole archive.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim aa As Integer = FreeFile()
         Try
             If (Button1.Text = "Rechercher") Then 'recherche de l'archivage
                 ComboBox1.Items.Clear()
@@ -468,7 +476,6 @@ Public Class Archives
 
                     Dim m1 As String
                     Dim m2 As String()
-                    Dim aa As Integer = FreeFile()
                     Dim lire As Integer
                     Dim cs(0) As Char : cs(0) = "|"
 
@@ -482,7 +489,8 @@ Public Class Archives
                                 m1 = LineInput(aa)
                                 m2 = m1.Split(cs)
                                 ' Only fields 2 and 3 are read here, so this step accepts lines in
-                                ' either layout; the name match is a case-insensitive prefix.
+                                ' either layout; the name match is a case-insensitive prefix. A
+                                ' shorter line ends the step in the catch, which closes the file.
                                 If (m2(2).ToUpper.StartsWith(Nom.ToUpper)) Then
                                     Dim mot As String = m2(3)
                                     ' Each first name is listed once; RechNom then needs an exact
@@ -523,6 +531,7 @@ Public Class Archives
                 End If
             End If
         Catch
+            FileClose(aa)
         End Try
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -595,7 +604,7 @@ Public Class Archives
             End If
 
         Catch
-
+            MessageBox.Show("Erreur de suppression", "Attention")
         End Try
     End Sub
 

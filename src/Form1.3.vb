@@ -191,10 +191,13 @@ Partial Public Class Form1
 
         Try
 
+            ' An extra key calls this again with an unchanged total, which neither beeps nor
+            ' moves compteurSon.
+            Dim nouveau As Boolean = (Label9.Text <> total.ToString)
             Label9.Text = (total)
             ' compteurSon goes up by one at each beep, so the next sound comes at the next
             ' multiple of NB. A total of 100 always beeps.
-            If total = Integer.Parse(NB) Or total = 100 Or total = compteurSon * Integer.Parse(NB) Then
+            If nouveau And (total = Integer.Parse(NB) Or total = 100 Or total = compteurSon * Integer.Parse(NB)) Then
 
                 compteurSon = compteurSon + 1
                 Try
@@ -594,9 +597,9 @@ sortie:
     Private Sub chargeListe(ByVal liste As ComboBox)
         'charge les cellules disponibles
         liste.Items.Clear()
+        Dim Numfich As Integer = FreeFile()
         Try
             Dim ch1 As String
-            Dim Numfich As Integer = FreeFile()
             Dim tab() As String
             Dim sep() As Char = {"|"}
             FileOpen(Numfich, fichcel, OpenMode.Input)
@@ -608,13 +611,14 @@ sortie:
                 ch1 = LineInput(Numfich)
                 tab = ch1.Split(sep)
                 ' The second '|'-separated field of each line is the cell name. A line without '|'
-                ' throws, which ends the load with the names read so far and leaves item 0
-                ' unselected.
+                ' throws, which ends the load with the names read so far, closes the file and
+                ' leaves item 0 unselected.
                 liste.Items.Add(tab(1))
             Loop
             FileClose(CInt(Numfich))
             liste.Text = liste.Items(0)
         Catch
+            FileClose(Numfich)
         End Try
 
     End Sub

@@ -128,6 +128,7 @@ Partial Public Class Form1
                 attend.Close()
             End If
         Catch
+            attend.Close()
         End Try
     End Sub
 

@@ -30,8 +30,9 @@ Public Class impression
         monDlgImp = PrintDialog1
         With monDlgImp
             .Document = monPrintDOc
-            .AllowSelection = True
-            .AllowSomePages = True
+            ' Only the whole file is printed, so neither a selection nor a page range is offered.
+            .AllowSelection = False
+            .AllowSomePages = False
             If .ShowDialog() <> DialogResult.OK Then
                 MessageBox.Show("choix <> OK", "")
             Else
@@ -70,8 +71,8 @@ Public Class impression
             rectF.Height = Gothas
             e.Graphics.DrawString(s, font, Brushes.Black, rectF)
             r += 1
-            ' A page stops after linemax + 1 lines.
-            If r > linemax Then Exit While
+            ' A page stops after linemax lines.
+            If r >= linemax Then Exit While
 
         End While
         ' When unread lines remain, PrintPage runs again and continues from the reader's current

@@ -393,16 +393,19 @@ Public Class textes
 
         FileOpen(canal, nom, OpenMode.Input)
 
-        While Not (EOF(canal))
-          chaine = LineInput(canal)
-          Dim ex() As String = chaine.Split(chainecarac)
-          ' Each line needs more than place fields, or this index throws. The loop never stops
-          ' early, so the last matching line wins.
-          If ex(place) = mot Then
-            ligne = chaine
-          End If
-        End While
-        FileClose(canal)
+        Try
+          While Not (EOF(canal))
+            chaine = LineInput(canal)
+            Dim ex() As String = chaine.Split(chainecarac)
+            ' Each line needs more than place fields, or this index throws; Finally still closes
+            ' the file. The loop never stops early, so the last matching line wins.
+            If ex(place) = mot Then
+              ligne = chaine
+            End If
+          End While
+        Finally
+          FileClose(canal)
+        End Try
 
         If ligne <> Nothing Then
           Return ligne
@@ -431,7 +434,7 @@ Public Class textes
   'suvant les lettre s de l'alphabet par exemple.
   'pour l'instant elle trie uniquement n'importe quel ">" ou "<". Trie par numero par exemple.
   'Affecter la valeur champ=NomDuChamp à trier. charactere=sperateur text. Il est
-  'compris entre 1 et le nombre total de champ par ligne. Sens=1 récupère dans le sens déroissant
+  'compris entre 0 et le nombre total de champ par ligne moins 1. Sens=1 récupère dans le sens déroissant
   'sens=dans l'autre sens.
   Public Sub trierFichier(ByVal nom As String, ByVal champ As Integer, ByVal charactere As Char, ByVal sens As Integer)
 
@@ -458,23 +461,26 @@ Public Class textes
     FileOpen(canal, nom, OpenMode.Input)
 
     'Ici on récupère les valeurs dans le tableau à deux variables
-    For i = 0 To nombrelignes - 1
-      'On récupère toute la ligne
-      fichier = LineInput(canal)
+    Try
+      For i = 0 To nombrelignes - 1
+        'On récupère toute la ligne
+        fichier = LineInput(canal)
 
-      'Grace à cette commande on différencie chacun des champs et sont affectés dans la variable nb
-      nb = fichier.Split(chainecarac)
+        'Grace à cette commande on différencie chacun des champs et sont affectés dans la variable nb
+        nb = fichier.Split(charactere)
 
-      'Ici les champs sont affectés dans le tableau à 2 variables
-      For j = 0 To nombrecolonnes - 1
-        ' Every line must have at least as many pipe fields as the first line, or nb(j) throws.
-        ' Fields are split on "|" here.
-        tableau(i, j) = nb(j)
+        'Ici les champs sont affectés dans le tableau à 2 variables
+        For j = 0 To nombrecolonnes - 1
+          ' Every line must have at least as many fields as the first line, or nb(j) throws;
+          ' Finally still closes the file.
+          tableau(i, j) = nb(j)
+        Next
+
       Next
-
-    Next
-    'Ici la fermeture du fichier se fait.
-    FileClose(canal)
+    Finally
+      'Ici la fermeture du fichier se fait.
+      FileClose(canal)
+    End Try
 
 
     'Ici on distingue une nouvelle méthode pour trier(Méthode par bulle)

@@ -1,8 +1,8 @@
 Public Class ArchivesTests
 
-    ''' <summary>Une ligne d'archive de 27 champs, comme Export l'écrit aujourd'hui.</summary>
-    Private Shared Function Ligne(ByVal tube As String, ByVal nom As String, ByVal prenom As String) As String
-        Return Now.ToShortDateString() & "|" & tube & "|" & nom & "|" & prenom & "|05|03|1970|60|30|5|4|1|Blastes|10|^^^^|?|^^^^|?|^^^^|?|^^^^|?|^^^^|?|10:30|contrôle|Administrateur"
+    ''' <summary>Une ligne d'archive de 27 champs, comme Export l'écrit aujourd'hui (ou le jour fait).</summary>
+    Private Shared Function Ligne(ByVal tube As String, ByVal nom As String, ByVal prenom As String, Optional ByVal fait As Date = Nothing) As String
+        Return If(fait = Nothing, Now, fait).ToShortDateString() & "|" & tube & "|" & nom & "|" & prenom & "|05|03|1970|60|30|5|4|1|Blastes|10|^^^^|?|^^^^|?|^^^^|?|^^^^|?|^^^^|?|10:30|contrôle|Administrateur"
     End Function
 
     ''' <summary>Une ancienne ligne de 23 champs, opérateur en 22, une valeur en 17.</summary>
@@ -17,14 +17,19 @@ Public Class ArchivesTests
     <Fact>
     Public Sub Les_recherches_trouvent_les_archives_et_le_tri_les_reordonne()
         Dim p As New Pilote
-        File.WriteAllLines(p.Archive(), {Ligne("T42", "DUPONT", "Jean"), Ligne("T7", "ALBERT", "Marie"), Ancienne()})
-        Dim parNumero(), parNom(), tous(), tries() As String
+        File.WriteAllLines(p.Archive(), {Ligne("T42", "DUPONT", "Jean"), Ligne("T7", "ALBERT", "Marie"), Ancienne(),
+                                         Ligne("T5", "BERNARD", "Luc", New Date(2025, 3, 11)), Ligne("T5", "BERNARD", "Luc", New Date(2027, 3, 9))})
+        Dim parNumero(), parDate(), parNom(), tous(), tries() As String
         p.Repondre("Archives", Sub(f)
                                    Dim a As Archives = DirectCast(f, Archives)
                                    a.RadioButton2.Checked = True
                                    a.TextBox1.Text = "T42"
                                    a.Button1.PerformClick()
                                    parNumero = Lignes(a.ListBox1)
+                                   a.TextBox1.Text = "T5"
+                                   a.DateTimePicker1.Value = New Date(2026, 3, 10)
+                                   a.Button1.PerformClick()
+                                   parDate = Lignes(a.ListBox1)
                                    a.RadioButton1.Checked = True
                                    a.TextBox1.Text = "dup"
                                    a.Button1.PerformClick()
@@ -42,10 +47,57 @@ Public Class ArchivesTests
         p.Lancer(Sub(f) f.MenuItem3.PerformClick())
         Assert.Single(parNumero)
         Assert.StartsWith("DUPONT", parNumero(0))
+        Assert.Single(parDate)
+        Assert.Contains(New Date(2027, 3, 9).ToShortDateString(), parDate(0))
         Assert.Equal(parNumero, parNom)
-        Assert.Equal(3, tous.Length)
+        Assert.Equal(5, tous.Length)
         Assert.StartsWith("MARTIN                *|", tous(2))
-        Assert.Equal(New String() {"ALBERT", "DUPONT", "MARTIN"}, tries.Select(Function(l) l.Split(" "c)(0)).ToArray())
+        Assert.Equal(New String() {"ALBERT", "BERNARD", "BERNARD", "DUPONT", "MARTIN"}, tries.Select(Function(l) l.Split(" "c)(0)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Une_ligne_courte_arrete_la_recherche_sans_bloquer_l_archive()
+        Dim p As New Pilote
+        File.WriteAllLines(p.Archive(), {Ligne("T42", "DUPONT", "Jean"), Ligne("T7", "ALBERT", "Marie"), Now.ToShortDateString() & "|T7|ALBERT|Marie"})
+        Dim vues As New List(Of String())
+        p.Repondre("Archives", Sub(f)
+                                   Dim a As Archives = DirectCast(f, Archives)
+                                   a.RadioButton3.Checked = True
+                                   a.Button1.PerformClick()
+                                   a.Button1.PerformClick()
+                                   vues.Add(Lignes(a.ListBox1))
+                                   a.RadioButton2.Checked = True
+                                   a.TextBox1.Text = "T7"
+                                   a.Button1.PerformClick()
+                                   vues.Add(Lignes(a.ListBox1))
+                                   a.RadioButton1.Checked = True
+                                   a.TextBox1.Text = "alb"
+                                   a.Button1.PerformClick()
+                                   a.Button1.PerformClick()
+                                   vues.Add(Lignes(a.ListBox1))
+                                   File.AppendAllText(p.Archive(), Environment.NewLine)
+                                   a.TextBox1.Text = "alb"
+                                   a.Button1.PerformClick()
+                                   a.RadioButton3.Checked = True
+                                   a.Button1.PerformClick()
+                                   vues.Add(Lignes(a.ListBox1))
+                                   f.Close()
+                               End Sub)
+        p.Lancer(Sub(f) f.MenuItem3.PerformClick())
+        ' Les lignes trouvées gardent leur numéro dans l'archive, et chaque recherche rouvre l'archive.
+        Dim numeros = vues.Select(Function(v) String.Join(",", v.Select(Function(l) l.Split("|"c)(11).Trim()))).ToArray()
+        Assert.Equal(New String() {"1,2", "2", "2", "1,2"}, numeros)
+        Assert.Equal(New String() {"message:Erreur de chargement", "message:Erreur de chargement", "message:Erreur de recherche par numéro",
+                                   "message:Erreur de recherche par nom", "message:Erreur de chargement"}, p.Messages().ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Le_tri_d_un_fichier_suit_son_separateur()
+        Dim fichier As String = Path.GetTempFileName()
+        File.WriteAllLines(fichier, {"b;2", "c;3", "a;1"})
+        Dim tx As New textes
+        tx.trierFichier(fichier, 1, ";"c, 1)
+        Assert.Equal(New String() {"a;1", "b;2", "c;3"}, File.ReadAllLines(fichier))
     End Sub
 
     <Fact>

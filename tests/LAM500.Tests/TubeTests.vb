@@ -65,4 +65,17 @@ Public Class TubeTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Une_touche_supplementaire_apres_le_signal_ne_decale_pas_le_suivant()
+        Dim p As New Pilote
+        Dim son As Reflection.FieldInfo = GetType(Form1).GetField("compteurSon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        p.Lancer(Sub(f)
+                     Pilote.Taper(f, New String("q"c, 100))
+                     Assert.Equal(2, son.GetValue(f))
+                     Pilote.Taper(f, "w")
+                     Assert.Equal("1", f.Label52.Text)
+                     Assert.Equal(2, son.GetValue(f))
+                 End Sub)
+    End Sub
+
 End Class
