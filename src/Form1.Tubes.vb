@@ -1,9 +1,6 @@
 Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-#End Region
     Private Const SND_NOSTOP As Integer = &H10
     ''' <summary>
     ''' Returns False when any two of the six boxes hold the same name. "-Aucune-" may appear in any
