@@ -680,7 +680,7 @@ Public Class Archives
         Catch
         End Try
     End Sub
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
+    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
         Try
             Dim ligne As String = Me.ListBox1.SelectedItem
             Dim num As Integer
@@ -704,7 +704,7 @@ Public Class Archives
 
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Try
             Dim ligne As String = Me.ListBox1.SelectedItem
             Dim num As Integer

@@ -428,7 +428,7 @@ sortie:
 
 #Region "Touches de comptage"
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 
         Try
 
