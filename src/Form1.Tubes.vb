@@ -102,10 +102,10 @@ Partial Public Class Form1
                     Label56.Text = Label62.Text
                     Label57.Text = Label63.Text
                 Else
-                    Dim T As Integer
+                    Dim somme As Integer
                     ' Integer.Parse throws on non-numeric label text. The empty Catch then ends
                     ' the update, and labels already written keep their new values.
-                    T = Integer.Parse(Label45.Text) + Integer.Parse(Label44.Text) + Integer.Parse(Label43.Text) + Integer.Parse(Label42.Text) + Integer.Parse(Label40.Text) + Integer.Parse(Label39.Text) + Integer.Parse(Label38.Text)
+                    somme = Integer.Parse(Label45.Text) + Integer.Parse(Label44.Text) + Integer.Parse(Label43.Text) + Integer.Parse(Label42.Text) + Integer.Parse(Label40.Text) + Integer.Parse(Label39.Text) + Integer.Parse(Label38.Text)
                     ' This is skipped only when both the new count and the average are "0". In
                     ' that case the mean would stay 0 anyway.
                     If Label11.Text <> "0" Or Label38.Text <> "0" Then
@@ -121,7 +121,7 @@ Partial Public Class Form1
                         Label40.Text = Int((Integer.Parse(Label40.Text) * (compteur - 1) + Integer.Parse(Label13.Text)) / compteur).ToString
                     End If
                     If Label14.Text <> "0" Or Label41.Text <> "0" Then
-                        Label41.Text = CStr(100 - T)
+                        Label41.Text = CStr(100 - somme)
                     End If
                     If Label18.Text <> "0" Or Label42.Text <> "0" Then
                         Label42.Text = Int((Integer.Parse(Label42.Text) * (compteur - 1) + Integer.Parse(Label18.Text)) / compteur).ToString
@@ -148,11 +148,11 @@ Partial Public Class Form1
                     ' they are updated. Label55 to Label57 stay out of this sum. Int truncates
                     ' each average, so the lost fractions end up in Label41: averages summing to
                     ' 85 give Label41 = 15.
-                    T = Integer.Parse(Label45.Text) + Integer.Parse(Label44.Text) + Integer.Parse(Label43.Text) + Integer.Parse(Label42.Text) + Integer.Parse(Label40.Text) + Integer.Parse(Label39.Text) + Integer.Parse(Label38.Text)
+                    somme = Integer.Parse(Label45.Text) + Integer.Parse(Label44.Text) + Integer.Parse(Label43.Text) + Integer.Parse(Label42.Text) + Integer.Parse(Label40.Text) + Integer.Parse(Label39.Text) + Integer.Parse(Label38.Text)
                     ' If Label14 and Label41 are both "0", the remainder is not recomputed and
-                    ' Label41 stays "0" whatever T is.
+                    ' Label41 stays "0" whatever somme is.
                     If Label14.Text <> "0" Or Label41.Text <> "0" Then
-                        Label41.Text = CStr(100 - T)
+                        Label41.Text = CStr(100 - somme)
                     End If
                 End If
             Else
@@ -206,15 +206,15 @@ Partial Public Class Form1
             ' Any numero.txt present is used, whatever the dialog returned. Without the file no
             ' line is appended, but the form is still cleared below.
             If File.Exists("C:\LAM500\numero.txt") Then
-                Dim V As String
-                V = tx.lire1("C:\LAM500\numero.txt")
+                Dim numero As String
+                numero = tx.lire1("C:\LAM500\numero.txt")
                 If Label40.Visible = False Then
-                    tx.ecrire("C:\LAM500\listeAttente.db", V & "|" & Label11.Text & "|" & Label12.Text & "|" & Label13.Text & "|" & Label14.Text & "|" & Label18.Text & "|" & ComboBox1.Text & "|" & Label30.Text & "|" & ComboBox2.Text & "|" & Label31.Text & "|" & ComboBox3.Text & "|" & Label33.Text & "|" & ComboBox4.Text & "|" & Label61.Text & "|" & ComboBox5.Text & "|" & Label62.Text & "|" & ComboBox6.Text & "|" & Label63.Text)
+                    tx.ecrire("C:\LAM500\listeAttente.db", numero & "|" & Label11.Text & "|" & Label12.Text & "|" & Label13.Text & "|" & Label14.Text & "|" & Label18.Text & "|" & ComboBox1.Text & "|" & Label30.Text & "|" & ComboBox2.Text & "|" & Label31.Text & "|" & ComboBox3.Text & "|" & Label33.Text & "|" & ComboBox4.Text & "|" & Label61.Text & "|" & ComboBox5.Text & "|" & Label62.Text & "|" & ComboBox6.Text & "|" & Label63.Text)
                 End If
                 If Label40.Visible = True Then
                     ' This is the same 17 fields as RESU.db with the tube number added as field 0.
-                    ' ListBox1_SelectedIndexChanged reads them back as W(1) to W(17).
-                    tx.ecrire("C:\LAM500\listeAttente.db", V & "|" & Label38.Text & "|" & Label39.Text & "|" & Label40.Text & "|" & Label41.Text & "|" & Label42.Text & "|" & ComboBox1.Text & "|" & Label43.Text & "|" & ComboBox2.Text & "|" & Label44.Text & "|" & ComboBox3.Text & "|" & Label45.Text & "|" & ComboBox4.Text & "|" & Label55.Text & "|" & ComboBox5.Text & "|" & Label56.Text & "|" & ComboBox6.Text & "|" & Label57.Text)
+                    ' ListBox1_SelectedIndexChanged reads them back as champs(1) to champs(17).
+                    tx.ecrire("C:\LAM500\listeAttente.db", numero & "|" & Label38.Text & "|" & Label39.Text & "|" & Label40.Text & "|" & Label41.Text & "|" & Label42.Text & "|" & ComboBox1.Text & "|" & Label43.Text & "|" & ComboBox2.Text & "|" & Label44.Text & "|" & ComboBox3.Text & "|" & Label45.Text & "|" & ComboBox4.Text & "|" & Label55.Text & "|" & ComboBox5.Text & "|" & Label56.Text & "|" & ComboBox6.Text & "|" & Label57.Text)
                 End If
             End If
             ls.chargementListep("C:\LAM500\listeAttente.db", ListBox1, 0)
@@ -259,30 +259,30 @@ Partial Public Class Form1
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Try
             Dim sep As Char() = {"|"c}
-            Dim W() As String
+            Dim champs() As String
             ' A reopened tube counts as one measurement. The next count is averaged with it:
             ' reopened 40 and new 50 give (40*1+50)/2 = 45.
             compteur = 1
-            ' The line must have at least 18 fields. With fewer, W(n) throws, and the labels and
+            ' The line must have at least 18 fields. With fewer, champs(n) throws, and the labels and
             ' combo boxes set before it keep the new text.
-            W = tx.lignemot(0, CStr(ListBox1.SelectedItem), "C:\LAM500\listeAttente.db").Split(sep)
-            Label38.Text = W(1)
-            Label39.Text = W(2)
-            Label40.Text = W(3)
-            Label41.Text = W(4)
-            Label42.Text = W(5)
-            ComboBox1.Text = W(6)
-            Label43.Text = W(7)
-            ComboBox2.Text = W(8)
-            Label44.Text = W(9)
-            ComboBox3.Text = W(10)
-            Label45.Text = W(11)
-            ComboBox4.Text = W(12)
-            Label55.Text = W(13)
-            ComboBox5.Text = W(14)
-            Label56.Text = W(15)
-            ComboBox6.Text = W(16)
-            Label57.Text = W(17)
+            champs = tx.lignemot(0, CStr(ListBox1.SelectedItem), "C:\LAM500\listeAttente.db").Split(sep)
+            Label38.Text = champs(1)
+            Label39.Text = champs(2)
+            Label40.Text = champs(3)
+            Label41.Text = champs(4)
+            Label42.Text = champs(5)
+            ComboBox1.Text = champs(6)
+            Label43.Text = champs(7)
+            ComboBox2.Text = champs(8)
+            Label44.Text = champs(9)
+            ComboBox3.Text = champs(10)
+            Label45.Text = champs(11)
+            ComboBox4.Text = champs(12)
+            Label55.Text = champs(13)
+            ComboBox5.Text = champs(14)
+            Label56.Text = champs(15)
+            ComboBox6.Text = champs(16)
+            Label57.Text = champs(17)
             Label38.Visible = True
             Label39.Visible = True
             Label40.Visible = True
