@@ -200,7 +200,6 @@ Public Class Archives
 
             Dim m1, middle As String
             Dim m2 As String()
-            Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
@@ -249,8 +248,7 @@ Public Class Archives
                     End If
                 End While
 
-                lire = aa
-                FileClose(lire)
+                FileClose(aa)
                 init()
             End If
 
@@ -272,7 +270,6 @@ Public Class Archives
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
             Dim m1, middle As String
             Dim m2 As String()
-            Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
@@ -303,8 +300,7 @@ Public Class Archives
                     End If
                 End While
 
-                lire = aa
-                FileClose(lire)
+                FileClose(aa)
                 init()
                 init2()
             End If
@@ -322,7 +318,6 @@ Public Class Archives
             ' Each scan calls init() when done, so the start date returns to today and the search
             ' text is cleared after every search.
             Me.DateTimePicker1.Value = Now
-            Dim S3 As String = Nothing
             Me.compteur = 0
             If Me.RadioButton1.Checked = True Then
                 Button1.Text = "Valider"
@@ -349,7 +344,6 @@ Public Class Archives
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
             Dim m1, middle As String
             Dim m2 As String()
-            Dim lire As Integer
             Dim cs(0) As Char : cs(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
@@ -378,8 +372,7 @@ Public Class Archives
                     End If
                 End While
 
-                lire = aa
-                FileClose(lire)
+                FileClose(aa)
                 init()
             End If
 
@@ -476,7 +469,6 @@ Public Class Archives
 
                     Dim m1 As String
                     Dim m2 As String()
-                    Dim lire As Integer
                     Dim cs(0) As Char : cs(0) = "|"
 
                     ' Empty text skips the scan, leaving the first-name list empty.
@@ -501,8 +493,7 @@ Public Class Archives
                                 End If
                             End While
 
-                            lire = aa
-                            FileClose(lire)
+                            FileClose(aa)
                             Try
                                 If Me.ComboBox1.Items.Count <> 0 Then
                                     Me.ComboBox1.Text = Me.ComboBox1.Items(0)

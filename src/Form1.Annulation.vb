@@ -173,10 +173,7 @@ Partial Public Class Form1
 
     Private Sub SonTouche()
         Try
-            Dim filename As String = "C:\LAM500\TOUCHE.wav"
-            Dim x As Integer = 3
-
-            sndPlaySound(filename, x)
+            sndPlaySound("C:\LAM500\TOUCHE.wav", SND_ASYNC Or SND_NODEFAULT)
 
         Catch ex As Exception
             ' Playback errors fall back to a plain beep.

@@ -201,9 +201,9 @@ Partial Public Class Form1
 
                 compteurSon = compteurSon + 1
                 Try
-                    ' Flag 3 is SND_ASYNC plus SND_NODEFAULT. Counting is not held up while the
-                    ' sound plays, and no default sound plays if the file is missing.
-                    Call sndPlaySound("C:\LAM500\MAX.wav", 3)
+                    ' Counting is not held up while the sound plays, and no default sound plays if
+                    ' the file is missing.
+                    Call sndPlaySound("C:\LAM500\MAX.wav", SND_ASYNC Or SND_NODEFAULT)
                 Catch ex As Exception
                     Beep()
                 End Try
@@ -395,7 +395,7 @@ sortie:
             ' The rollover happens only if the program is started on the first day of the year,
             ' since SauvAn is called only from Form1_Load. The copy is named after the year that
             ' is starting.
-            If dateTemp.Day = CDbl("01") AndAlso dateTemp.Month = CDbl("01") Then
+            If dateTemp.Day = 1 AndAlso dateTemp.Month = 1 Then
                 If IO.File.Exists(IO.Path.Combine(path, "Encours.sauv")) Then
                     ' An existing year file blocks a second rollover when the program is opened
                     ' again the same day.
@@ -615,7 +615,7 @@ sortie:
                 ' leaves item 0 unselected.
                 liste.Items.Add(tab(1))
             Loop
-            FileClose(CInt(Numfich))
+            FileClose(Numfich)
             liste.Text = liste.Items(0)
         Catch
             FileClose(Numfich)

@@ -77,7 +77,7 @@ Public Class impression
         End While
         ' When unread lines remain, PrintPage runs again and continues from the reader's current
         ' position.
-        e.HasMorePages = IIf(monFichier.Peek <> -1, True, False)
+        e.HasMorePages = monFichier.Peek <> -1
     End Sub
 #End Region
 

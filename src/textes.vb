@@ -444,7 +444,6 @@ Public Class textes
     Dim nb() As String
     Dim tableau(,) As String
     Dim mlitpa() As String
-    Dim chainecarac As Char() = {"|"c}
 
     'nombrelignes indique le nombre de lignes, nombrecolonnes le nombre de colonnes
     nombrelignes = NbLignes(nom)
