@@ -51,24 +51,24 @@ Public Class impression
     Private Sub monPrintDOc_printpage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles monPrintDOc.PrintPage
         Dim font As System.Drawing.Font
         font = New System.Drawing.Font("courier new", 10)
-        Dim Gothas As Single
+        Dim hauteurLigne As Single
         Dim lineI, linemax As Int32
         Dim pointF As PointF
         Dim r As Int32
         Dim rectF As RectangleF
         Dim s As String
 
-        Gothas = font.GetHeight(e.Graphics)
+        hauteurLigne = font.GetHeight(e.Graphics)
         r = 0
         ' Lines per page. A 900 margin height with a 15.5 line height gives 58.06, stored as 58.
-        linemax = e.MarginBounds.Height / Gothas
+        linemax = e.MarginBounds.Height / hauteurLigne
         While monFichier.Peek <> -1
             s = monFichier.ReadLine
             pointF = New PointF(e.MarginBounds.Left, _
-                                           e.MarginBounds.Top + r * Gothas)
+                                           e.MarginBounds.Top + r * hauteurLigne)
             rectF.Location = pointF
             rectF.Width = e.MarginBounds.Width
-            rectF.Height = Gothas
+            rectF.Height = hauteurLigne
             e.Graphics.DrawString(s, font, Brushes.Black, rectF)
             r += 1
             ' A page stops after linemax lines.

@@ -443,7 +443,7 @@ Public Class textes
     Dim fichier As String
     Dim nb() As String
     Dim tableau(,) As String
-    Dim mlitpa() As String
+    Dim tampon() As String
 
     'nombrelignes indique le nombre de lignes, nombrecolonnes le nombre de colonnes
     nombrelignes = NbLignes(nom)
@@ -453,7 +453,7 @@ Public Class textes
 
     'Ici on déclare un tableau qui contiendra toutes les valeurs 
     ReDim tableau(nombrelignes, nombrecolonnes)
-    ReDim mlitpa(nombrecolonnes)
+    ReDim tampon(nombrecolonnes)
     'On ouvre le fichier
 
     canal = FreeFile()
@@ -494,9 +494,9 @@ Public Class textes
         If String.Compare(tableau(i, champ), tableau(i + 1, champ), True) = sens Then
           'Les deux ligne sont placée par rapprot à la valeur du champ
           For j = 0 To nombrecolonnes - 1
-            mlitpa(j) = tableau(i, j)
+            tampon(j) = tableau(i, j)
             tableau(i, j) = tableau(i + 1, j)
-            tableau(i + 1, j) = mlitpa(j)
+            tableau(i + 1, j) = tampon(j)
           Next
         End If
       Next
