@@ -16,7 +16,7 @@ Public Class Archives
     Private Nom, numéro As String
     Private dater As DateTime
     Private compteur As Integer = 0
-    Private S3 As String = Nothing
+    Private ligneListe As String = Nothing
     Private numero As Integer
     ''' <summary>
     ''' One detail form is kept for the life of this form; ShowDialog hides it on close rather than
@@ -60,16 +60,16 @@ Public Class Archives
     End Sub
     Private Sub ChargeTitre()
         Try
-            Dim S1 As String
+            Dim titre As String
             Me.ListBox2.Items.Clear()
-            S1 = S1 & Longueur("Nom", 30)
-            S1 = S1 & Longueur("Prénom", 24)
-            S1 = S1 & Longueur("Née le", 17)
-            S1 = S1 & Longueur("Résultats en %", 30)
-            S1 = S1 & Longueur("Date", 16)
-            S1 = S1 & Longueur("Numéro", 27)
-            S1 = S1 & Longueur("Opérateur", 15)
-            Me.ListBox2.Items.Add(S1)
+            titre = titre & Longueur("Nom", 30)
+            titre = titre & Longueur("Prénom", 24)
+            titre = titre & Longueur("Née le", 17)
+            titre = titre & Longueur("Résultats en %", 30)
+            titre = titre & Longueur("Date", 16)
+            titre = titre & Longueur("Numéro", 27)
+            titre = titre & Longueur("Opérateur", 15)
+            Me.ListBox2.Items.Add(titre)
         Catch ex As Exception
 
         End Try
@@ -193,38 +193,38 @@ Public Class Archives
         End Try
     End Function
     Private Sub RechNum()
-        Dim aa As Integer = FreeFile()
+        Dim canal As Integer = FreeFile()
         Try 'recherche de l'archivage par rapport au numéro de tube
             numéro = TextBox1.Text
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
 
-            Dim m1, middle As String
-            Dim m2 As String()
-            Dim cs(0) As Char : cs(0) = "|"
+            Dim ligne, middle As String
+            Dim champs As String()
+            Dim sep(0) As Char : sep(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
-                FileOpen(aa, ouvrebase, OpenMode.Input)
-                While Not (EOF(aa))
+                FileOpen(canal, ouvrebase, OpenMode.Input)
+                While Not (EOF(canal))
 
-                    m1 = LineInput(aa)
+                    ligne = LineInput(canal)
                     ' compteur counts every line read, matching or not, so the number at the end
                     ' of a row is the record's 1-based line in the archive file. init() sets it
                     ' back to 0 after each pass, the catch included; without that reset the next
                     ' scan would continue from the previous total.
                     compteur += 1
-                    m2 = m1.Split(cs)
+                    champs = ligne.Split(sep)
                     ' Records with more than 23 fields carry the extra result fields 19, 21 and 23
                     ' and keep the operator in field 26; shorter ones keep it in field 22. The
                     ' short branch reads up to field 22, so a line with fewer than 23 fields, a
                     ' blank line included, raises an error and the catch ends the scan, closing
                     ' the file.
-                    If m2.Length > 23 Then
+                    If champs.Length > 23 Then
                         ' Field 0, written as short-date text, is compared as a date with the
                         ' picker's day.
-                        If (m2(1) = numéro And CDate(m2(0)) >= DateTimePicker1.Value.Date) Then
+                        If (champs(1) = numéro And CDate(champs(0)) >= DateTimePicker1.Value.Date) Then
                             ' A "*" beside the name marks a record whose field 20 is not "^^^^" or
                             ' where any listed result field is not "?".
-                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?" Or m2(19) <> "?" Or m2(21) <> "?" Or m2(23) <> "?") Then
+                            If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?" Or champs(19) <> "?" Or champs(21) <> "?" Or champs(23) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
                             End If
@@ -233,22 +233,22 @@ Public Class Archives
                             ' field 0, 9 the tube number, 10 the operator, 11 the line number.
                             ' Tri's field numbers and the index read on selection depend on this
                             ' order, so the other copies of this line must change with it.
-                            S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(26), 14) & "|    " & compteur.ToString
-                            Me.ListBox1.Items.Add(S3)
+                            ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(26), 14) & "|    " & compteur.ToString
+                            Me.ListBox1.Items.Add(ligneListe)
                         End If
                     Else
-                        If (m2(1) = numéro And CDate(m2(0)) >= DateTimePicker1.Value.Date) Then
-                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
+                        If (champs(1) = numéro And CDate(champs(0)) >= DateTimePicker1.Value.Date) Then
+                            If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
                             End If
-                            S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(22), 14) & "|    " & compteur.ToString
-                            Me.ListBox1.Items.Add(S3)
+                            ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(22), 14) & "|    " & compteur.ToString
+                            Me.ListBox1.Items.Add(ligneListe)
                         End If
                     End If
                 End While
 
-                FileClose(aa)
+                FileClose(canal)
                 init()
             End If
 
@@ -257,55 +257,55 @@ Public Class Archives
             End If
 
         Catch
-            FileClose(aa)
+            FileClose(canal)
             init()
             MessageBox.Show("Erreur de recherche par numéro", "Attention")
         End Try
     End Sub
     Private Sub RechNom()
-        Dim aa As Integer = FreeFile()
+        Dim canal As Integer = FreeFile()
         Try 'recheche de l'archivage par rapport au nom
             Nom = TextBox1.Text
 
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
-            Dim m1, middle As String
-            Dim m2 As String()
-            Dim cs(0) As Char : cs(0) = "|"
+            Dim ligne, middle As String
+            Dim champs As String()
+            Dim sep(0) As Char : sep(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
-                FileOpen(aa, ouvrebase, OpenMode.Input)
-                While Not (EOF(aa))
+                FileOpen(canal, ouvrebase, OpenMode.Input)
+                While Not (EOF(canal))
 
-                    m1 = LineInput(aa)
+                    ligne = LineInput(canal)
                     compteur += 1
-                    m2 = m1.Split(cs)
-                    If m2.Length > 23 Then
-                        If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(m2(0)) >= DateTimePicker1.Value.Date And m2(3) = ComboBox1.Text) Then
-                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?" Or m2(19) <> "?" Or m2(21) <> "?" Or m2(23) <> "?") Then
+                    champs = ligne.Split(sep)
+                    If champs.Length > 23 Then
+                        If (champs(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(champs(0)) >= DateTimePicker1.Value.Date And champs(3) = ComboBox1.Text) Then
+                            If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?" Or champs(19) <> "?" Or champs(21) <> "?" Or champs(23) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
                             End If
-                            S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(26), 14) & "|    " & compteur.ToString
-                            Me.ListBox1.Items.Add(S3)
+                            ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(26), 14) & "|    " & compteur.ToString
+                            Me.ListBox1.Items.Add(ligneListe)
                         End If
-                    Else : If (m2(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(m2(0)) >= DateTimePicker1.Value.Date And m2(3) = ComboBox1.Text) Then
-                            If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
+                    Else : If (champs(2).ToUpper.StartsWith(Nom.ToUpper) And CDate(champs(0)) >= DateTimePicker1.Value.Date And champs(3) = ComboBox1.Text) Then
+                            If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?") Then
                                 middle = "*"
                             Else : middle = " "
                             End If
-                            S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(22), 14) & "|    " & compteur.ToString
-                            Me.ListBox1.Items.Add(S3)
+                            ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(22), 14) & "|    " & compteur.ToString
+                            Me.ListBox1.Items.Add(ligneListe)
 
                         End If
                     End If
                 End While
 
-                FileClose(aa)
+                FileClose(canal)
                 init()
                 init2()
             End If
         Catch
-            FileClose(aa)
+            FileClose(canal)
             init()
             MessageBox.Show("Erreur de recherche par nom", "Attention")
         End Try
@@ -336,43 +336,43 @@ Public Class Archives
         Button1.Text = "Valider"
     End Sub
     Private Sub voir()
-        Dim aa As Integer = FreeFile()
+        Dim canal As Integer = FreeFile()
         Try
             ListBox1.Items.Clear()
             numéro = TextBox1.Text
 
             Dim ouvrebase As String = base(Me.ComboBox2.Text)
-            Dim m1, middle As String
-            Dim m2 As String()
-            Dim cs(0) As Char : cs(0) = "|"
+            Dim ligne, middle As String
+            Dim champs As String()
+            Dim sep(0) As Char : sep(0) = "|"
 
             If File.Exists(ouvrebase) = True Then
 
-                FileOpen(aa, ouvrebase, OpenMode.Input)
-                While Not (EOF(aa))
+                FileOpen(canal, ouvrebase, OpenMode.Input)
+                While Not (EOF(canal))
 
-                    m1 = LineInput(aa)
+                    ligne = LineInput(canal)
                     compteur += 1
-                    m2 = m1.Split(cs)
-                    If m2.Length > 23 Then
-                        If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?" Or m2(19) <> "?" Or m2(21) <> "?" Or m2(23) <> "?") Then
+                    champs = ligne.Split(sep)
+                    If champs.Length > 23 Then
+                        If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?" Or champs(19) <> "?" Or champs(21) <> "?" Or champs(23) <> "?") Then
                             middle = "*"
                         Else : middle = " "
                         End If
-                        S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(26), 14) & "|    " & compteur.ToString
-                        Me.ListBox1.Items.Add(S3)
+                        ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(26), 14) & "|    " & compteur.ToString
+                        Me.ListBox1.Items.Add(ligneListe)
                     Else
-                        If (m2(20) <> "^^^^" Or m2(13) <> "?" Or m2(15) <> "?" Or m2(17) <> "?") Then
+                        If (champs(20) <> "^^^^" Or champs(13) <> "?" Or champs(15) <> "?" Or champs(17) <> "?") Then
                             middle = "*"
                         Else : middle = " "
                         End If
-                        S3 = Longueur(m2(2), 21) & " " & middle & "| " & Longueur(m2(3), 15) & " | " & m2(4) & "/" & m2(5) & "/" & m2(6) & " | " & Longueur2(m2(7), 3) & " | " & Longueur2(m2(8), 3) & " | " & Longueur2(m2(9), 3) & " | " & Longueur2(m2(10), 3) & " | " & Longueur2(m2(11), 3) & " | " & m2(0) & " | " & Longueur(m2(1), 21) & "|" & Longueur(m2(22), 14) & "|    " & compteur.ToString
-                        Me.ListBox1.Items.Add(S3)
+                        ligneListe = Longueur(champs(2), 21) & " " & middle & "| " & Longueur(champs(3), 15) & " | " & champs(4) & "/" & champs(5) & "/" & champs(6) & " | " & Longueur2(champs(7), 3) & " | " & Longueur2(champs(8), 3) & " | " & Longueur2(champs(9), 3) & " | " & Longueur2(champs(10), 3) & " | " & Longueur2(champs(11), 3) & " | " & champs(0) & " | " & Longueur(champs(1), 21) & "|" & Longueur(champs(22), 14) & "|    " & compteur.ToString
+                        Me.ListBox1.Items.Add(ligneListe)
 
                     End If
                 End While
 
-                FileClose(aa)
+                FileClose(canal)
                 init()
             End If
 
@@ -380,7 +380,7 @@ Public Class Archives
                 MessageBox.Show("Base de donnée vide", "Attention")
             End If
         Catch
-            FileClose(aa)
+            FileClose(canal)
             init()
             MessageBox.Show("Erreur de chargement", "Attention")
         End Try
@@ -443,7 +443,7 @@ Public Class Archives
     ''' runs the search chosen by the radio buttons, "Voir" lists the whole archive.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim aa As Integer = FreeFile()
+        Dim canal As Integer = FreeFile()
         Try
             If (Button1.Text = "Rechercher") Then 'recherche de l'archivage
                 ComboBox1.Items.Clear()
@@ -467,24 +467,24 @@ Public Class Archives
                     Nom = TextBox1.Text
                     Dim ouvrebase As String = base(Me.ComboBox2.Text)
 
-                    Dim m1 As String
-                    Dim m2 As String()
-                    Dim cs(0) As Char : cs(0) = "|"
+                    Dim ligne As String
+                    Dim champs As String()
+                    Dim sep(0) As Char : sep(0) = "|"
 
                     ' Empty text skips the scan, leaving the first-name list empty.
                     If TextBox1.Text <> Nothing Then
 
                         If File.Exists(ouvrebase) = True Then
-                            FileOpen(aa, ouvrebase, OpenMode.Input)
-                            While Not (EOF(aa))
+                            FileOpen(canal, ouvrebase, OpenMode.Input)
+                            While Not (EOF(canal))
 
-                                m1 = LineInput(aa)
-                                m2 = m1.Split(cs)
+                                ligne = LineInput(canal)
+                                champs = ligne.Split(sep)
                                 ' Only fields 2 and 3 are read here, so this step accepts lines in
                                 ' either layout; the name match is a case-insensitive prefix. A
                                 ' shorter line ends the step in the catch, which closes the file.
-                                If (m2(2).ToUpper.StartsWith(Nom.ToUpper)) Then
-                                    Dim mot As String = m2(3)
+                                If (champs(2).ToUpper.StartsWith(Nom.ToUpper)) Then
+                                    Dim mot As String = champs(3)
                                     ' Each first name is listed once; RechNom then needs an exact
                                     ' match between field 3 and the one chosen.
                                     If Not (Me.ComboBox1.Items.Contains(mot)) Then
@@ -493,7 +493,7 @@ Public Class Archives
                                 End If
                             End While
 
-                            FileClose(aa)
+                            FileClose(canal)
                             Try
                                 If Me.ComboBox1.Items.Count <> 0 Then
                                     Me.ComboBox1.Text = Me.ComboBox1.Items(0)
@@ -522,7 +522,7 @@ Public Class Archives
                 End If
             End If
         Catch
-            FileClose(aa)
+            FileClose(canal)
         End Try
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
