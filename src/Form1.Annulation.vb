@@ -1,8 +1,5 @@
 Imports System.Windows.Forms
-Imports System.Data.OleDb
-Imports System.object
 Imports System.Math
-Imports System.Security.Cryptography
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -118,12 +115,12 @@ Partial Public Class Form1
                 Y = Integer.Parse(Label6.Text)
                 Z = Integer.Parse(Label8.Text)
                 U = Integer.Parse(Label17.Text)
-                j = Integer.Parse(Label28.Text)
-                k = Integer.Parse(Label29.Text)
-                l = Integer.Parse(Label32.Text)
-                r = Integer.Parse(Label52.Text)
-                s = Integer.Parse(Label53.Text)
-                v = Integer.Parse(Label54.Text)
+                J = Integer.Parse(Label28.Text)
+                K = Integer.Parse(Label29.Text)
+                L = Integer.Parse(Label32.Text)
+                R = Integer.Parse(Label52.Text)
+                S = Integer.Parse(Label53.Text)
+                V = Integer.Parse(Label54.Text)
 
                 attend.Close()
             End If

@@ -18,7 +18,7 @@ Partial Public Class Form1
                 COD.ShowDialog() 'sélectioner la cellule
 
                 initialisation(0)
-                timer1.Start()
+                Timer1.Start()
                 SauvAn() 'sauvegarde automatique
 
                 Label38.Visible = False
@@ -32,7 +32,7 @@ Partial Public Class Form1
 
                 ' listeAttente.db is cleared at every launch.
                 If IO.File.Exists("C:\LAM500\listeAttente.db") Then IO.File.Delete("C:\LAM500\listeAttente.db")
-                Label50.text = "2.01"
+                Label50.Text = "2.01"
             Else
                 Close()
             End If
@@ -165,13 +165,13 @@ Partial Public Class Form1
             ' Without the time file the timer is disabled here. However, Form1_Load and
             ' ReInitTimer call Start afterwards, which enables it again.
             If IO.File.Exists("C:\LAM500\time") = True Then
-                timer1.Enabled = True
+                Timer1.Enabled = True
                 ' The file text is converted to an Integer interval in milliseconds. Non-numeric
                 ' content throws, and the catch skips the rest of the reset.
-                timer1.Interval = tx.lire1("C:\LAM500\time")
-                compte = timer1.Interval
+                Timer1.Interval = tx.lire1("C:\LAM500\time")
+                compte = Timer1.Interval
             Else
-                timer1.Enabled = False
+                Timer1.Enabled = False
             End If
 
             'fichier pour coller les resultats
@@ -335,11 +335,11 @@ Partial Public Class Form1
     Private Sub ReInitTimer()
         '********************************************************
         Try
-            timer1.Stop()
+            Timer1.Stop()
             ' Restarting resets the countdown, so the idle period runs from the end of the dialog.
             ' The interval here comes from compte, which initialisation reads from the time file.
-            timer1.Interval = compte
-            timer1.Start()
+            Timer1.Interval = compte
+            Timer1.Start()
         Catch
         End Try
 
@@ -435,7 +435,7 @@ sortie:
             'ATTENTION ON AJOUTE 1 AU COMPTEUR DE TRANSFO 
 
             If e.KeyChar = (ChrW(A)) Then
-                sontouche()
+                SonTouche()
                 W = W + 1
                 T = T + 1
                 Label2.Text = W.ToString
@@ -444,7 +444,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(B)) Then
-                sontouche()
+                SonTouche()
                 X = X + 1
                 T = T + 1
                 Label4.Text = X.ToString
@@ -453,7 +453,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(C)) Then
-                sontouche()
+                SonTouche()
                 Y = Y + 1
                 T = T + 1
                 Label6.Text = Y.ToString
@@ -462,7 +462,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(D)) Then
-                sontouche()
+                SonTouche()
                 Z = Z + 1
                 T = T + 1
                 Label8.Text = Z.ToString
@@ -471,7 +471,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(F)) Then
-                sontouche()
+                SonTouche()
                 U = U + 1
                 T = T + 1
                 Label17.Text = U.ToString
@@ -480,7 +480,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(G)) Then
-                sontouche()
+                SonTouche()
                 J = J + 1
                 T = T + 1
                 Label28.Text = J.ToString
@@ -492,7 +492,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(H)) Then
-                sontouche()
+                SonTouche()
                 K = K + 1
                 T = T + 1
                 Label29.Text = K.ToString
@@ -502,7 +502,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = (ChrW(I)) Then
-                sontouche()
+                SonTouche()
                 L = L + 1
                 T = T + 1
                 Label32.Text = L.ToString
@@ -513,7 +513,7 @@ sortie:
 
 
             ElseIf e.KeyChar = Label58.Text Then
-                sontouche()
+                SonTouche()
                 R = R + 1
                 Label52.Text = R.ToString
                 If ComboBox4.Text = "-Aucune-" Then MessageBox.Show("pensez à choisir le nom de la cellule", "Attention", MessageBoxButtons.OK)
@@ -522,7 +522,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = Label59.Text Then
-                sontouche()
+                SonTouche()
                 S = S + 1
                 Label53.Text = S.ToString
                 If ComboBox5.Text = "-Aucune-" Then MessageBox.Show("pensez à choisir le nom de la cellule", "Attention", MessageBoxButtons.OK)
@@ -531,7 +531,7 @@ sortie:
                 Button8.Visible = True
 
             ElseIf e.KeyChar = Label60.Text Then
-                sontouche()
+                SonTouche()
                 V = V + 1
                 Label54.Text = V.ToString
                 If ComboBox6.Text = "-Aucune-" Then MessageBox.Show("pensez à choisir le nom de la cellule", "Attention", MessageBoxButtons.OK)

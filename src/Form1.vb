@@ -3,7 +3,6 @@ Imports System
 Imports System.Drawing
 Imports System.ComponentModel
 Imports System.Windows.Forms
-Imports System.Data.OleDb
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -164,15 +163,15 @@ Partial Public Class Form1
     Private Z As Integer
     Private T As Integer
     Private U As Integer
-    Private j As Integer
-    Private k As Integer
-    Private l As Integer
+    Private J As Integer
+    Private K As Integer
+    Private L As Integer
     Private O As Integer
     Private P As Integer
     Private Q As Integer
-    Private r As Integer
-    Private s As Integer
-    Private v As Integer
+    Private R As Integer
+    Private S As Integer
+    Private V As Integer
     Private test As Integer = 0
     ''' <summary>
     ''' These absolute paths are used as written, so the data files are found only under C:\LAM500,
